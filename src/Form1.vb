@@ -21,7 +21,6 @@ Partial Public Class Form1
     ''' form.
     ''' </summary>
     Private Sub Initialise_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Initialise.Click
-        Dim Value As Integer
         Dim HCI_Status As Integer
         HCI_Status = CM_Initialise()
         If HCI_Status = 0 Then      'Success!

@@ -33,11 +33,10 @@ Partial Public Class Form1
 
         Dim BoardType As Integer
         Dim Board As Integer
-        Dim GetBoardType As Integer
         Board = 1
-        GetBoardType = CM_GetBoardType(Board)
+        BoardType = CM_GetBoardType(Board)
         ' Any other return, including a failure status, falls to the else branch.
-        If GetBoardType = 5 Then        'Motor control slave board found
+        If BoardType = 5 Then        'Motor control slave board found
             Board1Type.Text = "Motor Slave Found"
         Else
             Board1Type.Text = "Unexpected Board Type Found"
